@@ -7,8 +7,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim m_int礼物 As Integer
-    Dim m_strDiskSN As String
-    Private Shared g_KeyIV() As Byte
+    Dim m_strDiskSN As String = ""
+    Private Shared g_KeyIV() As Byte = {&H51, &H4D, &H2A, &H17, &H6C, &H39, &HE4, &H08}
     Dim mi As Form1.MEMORY_INFO
 
     Public Function strCut(ByVal strContent, ByVal StartStr, ByVal EndStr, ByVal CutType) As String

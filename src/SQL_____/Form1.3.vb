@@ -49,17 +49,6 @@ Partial Public Class Form1
     Dim Vo As Integer
 
     Private Delegate Sub BooleanCallback(ByVal value As Boolean)
-
-    Public Structure MEMORY_INFO
-        Public dwLength As UInt32
-        Public dwMemoryLoad As UInt32
-        Public dwTotalPhys As UInt32
-        Public dwAvailPhys As UInt32
-        Public dwTotalPageFile As UInt32
-        Public dwAvailPageFile As UInt32
-        Public dwTotalVirtual As UInt32
-        Public dwAvailVirtual As UInt32
-    End Structure
 #End Region
 
 #Region "启动停止暂停服务"
@@ -177,7 +166,7 @@ Partial Public Class Form1
                 End If
             Next
             Dim u As Integer = 0
-            u = CInt(Ve / 1024)
+            u = Ve * 1024
             If Va >= u Then
                 Dim S0 As New Thread(AddressOf 执行释放)
                 S0.Start()
@@ -300,7 +289,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "计时器计数"
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Try
             If Vi = True Then
                 Timer1.Enabled = False
@@ -360,7 +349,7 @@ Partial Public Class Form1
 
 #Region "版本选择"
 
-    Private Sub ComboBox1版本_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboBox1版本_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1版本.SelectedIndexChanged
         Try
             WriteIni(ini_file_name, "版本", CStr(ComboBox1版本.SelectedIndex), ini_encoding)
         Catch ex As Exception

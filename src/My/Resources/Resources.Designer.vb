@@ -233,9 +233,89 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property 关闭() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("关闭", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 关闭_中间() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("关闭_中间", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 分隔线() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("分隔线", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property 启动() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("启动", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 头栏背景() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("头栏背景", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 指示灯_亮() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("指示灯_亮", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 指示灯_启动() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("指示灯_启动", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 指示灯_暂停() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("指示灯_暂停", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 数据库() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("数据库", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -253,9 +333,89 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property 最小化() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("最小化", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 窗体右上_窗体左上() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("窗体右上_窗体左上", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 窗体头_中() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("窗体头_中", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 窗体头_左() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("窗体头_左", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property 联系() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("联系", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 背景() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("背景", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 背景_匣边() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("背景_匣边", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 进程() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("进程", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property 退出() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("退出", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
