@@ -43,26 +43,30 @@ Public Module Window
     End Sub
 
     ''' <summary>
-    ''' Runs the window's messages until the condition holds; False after the timeout.
+    ''' Runs the window's messages until the condition holds, answering the message boxes that
+    ''' Timer1 opens while a release runs; False after the timeout.
     ''' </summary>
     Public Function Pump(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim until As Date = Now.AddSeconds(seconds)
-        While Not condition()
-            If Now > until Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Return True
+        Answering(DialogResult.OK, Sub()
+                                       While Not condition() AndAlso Now < until
+                                           Application.DoEvents()
+                                           Threading.Thread.Sleep(20)
+                                       End While
+                                   End Sub)
+        Return condition()
     End Function
 
     ''' <summary>
-    ''' Runs action, answering each message box it opens with answer.
+    ''' Runs action, answering each message box it opens with answer; returns how many it answered.
     ''' </summary>
-    Public Sub Answering(ByVal answer As DialogResult, ByVal action As Action)
+    Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As Integer
+        Dim answered As Integer = 0
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
                                    box.DialogResult = answer
+                                   answered += 1
                                Next
                            End Sub
         t.Start()
@@ -71,11 +75,24 @@ Public Module Window
         Finally
             t.Dispose()
         End Try
-    End Sub
+        Return answered
+    End Function
 
     ''' <summary>
     ''' Megabytes resident in the process.
     ''' </summary>
+    ''' <summary>
+    ''' Physical memory in MB as the program sees it through GlobalMemoryStatus: at most 2 GB.
+    ''' </summary>
+    Public Function TotalMB() As Integer
+        Dim kb As Long = CLng(File.ReadAllLines("/proc/meminfo")(0).Split(" "c).Where(Function(w) w <> "")(1))
+        Return CInt(Math.Min(kb * 1024, Integer.MaxValue) / 1024 / 1024)
+    End Function
+
+    Public Function KeyUp(ByVal f As Form1, ByVal key As Keys) As Integer
+        Return Answering(DialogResult.OK, Sub() CallPrivate(f.TextBox释放值, "OnKeyUp", New KeyEventArgs(key)))
+    End Function
+
     Public Function ResidentMB(ByVal p As Process) As Integer
         p.Refresh()
         Return CInt(p.WorkingSet64 / 1024 / 1024)
@@ -91,7 +108,8 @@ Public Class Sqlservr
     Public ReadOnly Output As New Text.StringBuilder
 
     Public Sub New(ByVal poolMB As Integer)
-        Process = Process.Start(New ProcessStartInfo("mono", """" & AppDomain.CurrentDomain.BaseDirectory & "/sqlservr.exe"" " & poolMB) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sqlservr")
+        Process = Process.Start(New ProcessStartInfo(exe, """" & exe & ".exe"" " & poolMB) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         AddHandler Process.OutputDataReceived, Sub(s, e) SyncLockAppend(e.Data)
         Process.BeginOutputReadLine()
         Assert.True(Pump(Function() Said("listening")), "sqlservr did not start")
@@ -109,8 +127,13 @@ Public Class Sqlservr
         End SyncLock
     End Function
 
+    ''' <summary>
+    ''' Ends every sqlservr, also one that the service stand-in started.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Process.HasExited Then Process.Kill()
-        Process.WaitForExit()
+        For Each p As Process In Process.GetProcessesByName("sqlservr")
+            p.Kill()
+            p.WaitForExit()
+        Next
     End Sub
 End Class

@@ -1,8 +1,9 @@
 ' Stand-in for System.ServiceProcess.ServiceController, compiled into the program on builds that
 ' are not for Windows, where Mono's throws NotImplementedException. It knows one service,
-' MSSQLSERVER: the SQL Server stand-in of stubs/sqlservr, run under Mono as a process named
-' sqlservr. Start runs the sqlservr.exe that the environment variable SQLSERVR_EXE names, else the
-' one beside the program, with the arguments in SQLSERVR_ARGS; Stop ends it; Pause suspends it.
+' MSSQLSERVER: the SQL Server stand-in of stubs/sqlservr, a process named sqlservr. Start runs the
+' sqlservr.exe that the environment variable SQLSERVR_EXE names, else the one beside the program,
+' through the sqlservr launcher beside it, with the arguments in SQLSERVR_ARGS; Stop ends it;
+' Pause suspends it.
 Namespace System.ServiceProcess
 Public Enum ServiceControllerStatus
     Stopped = 1
@@ -43,7 +44,7 @@ Public Class ServiceController
         If ServiceProcess() IsNot Nothing Then Throw New InvalidOperationException("An instance of the service is already running.")
         Dim exe As String = Environment.GetEnvironmentVariable("SQLSERVR_EXE")
         If String.IsNullOrEmpty(exe) Then exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sqlservr.exe")
-        Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & Environment.GetEnvironmentVariable("SQLSERVR_ARGS")) With {.UseShellExecute = False})
+        Process.Start(New ProcessStartInfo(IO.Path.ChangeExtension(exe, Nothing), """" & exe & """ " & Environment.GetEnvironmentVariable("SQLSERVR_ARGS")) With {.UseShellExecute = False})
         While Status <> ServiceControllerStatus.Running
             Threading.Thread.Sleep(50)
         End While

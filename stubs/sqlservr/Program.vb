@@ -1,10 +1,10 @@
-' Stand-in for SQL Server (the MSSQLSERVER service), run under Mono so that its process is named
-' sqlservr. It holds a buffer pool of real memory and listens on loopback with as much TDS as
+' Stand-in for SQL Server (the MSSQLSERVER service), run under Mono by the copy of the Mono runtime
+' named sqlservr that the build puts beside it, so that its process is named sqlservr. It holds a buffer pool of real memory and listens on loopback with as much TDS as
 ' System.Data.SqlClient needs: pre-login without encryption, a login for any user, SQL batches and
 ' RPC requests (sp_executesql with parameters), each answered with DONE. When 'max server memory'
 ' is set through sp_configure, the pool is freed down to that many MB and stays there; every other
 ' statement is just accepted.
-' Usage: mono sqlservr.exe [pool MB, 300] [port, 1433]
+' Usage: ./sqlservr sqlservr.exe [pool MB, 300] [port, 1433]
 Module Program
     Const MB As Integer = 1024 * 1024
     ReadOnly pool As New List(Of IntPtr)
