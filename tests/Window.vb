@@ -4,16 +4,20 @@ Imports System.Reflection
 ''' Opens Form1 the way Sub Main does and reaches its handlers, and runs the SQL Server stand-in.
 ''' </summary>
 Public Module Window
-    Public Const 连接 As String = "Data Source=127.0.0.1,1433;User ID=sa;Password=sa;Connect Timeout=5"
+    Public Const 连接 As String = "Data Source=127.0.0.1,1433;User ID=sa;Password=sa;Connect Timeout=5;Pooling=false"
 
     ''' <summary>
-    ''' A shown Form1; the settings file is cleared first unless keep is set.
+    ''' A shown Form1, the windows of earlier tests stopped; the settings file is cleared first unless
+    ''' keep is set, then given the connection.
     ''' </summary>
-    Public Function Open(Optional ByVal keep As Boolean = False) As Form1
+    Public Function Open(Optional ByVal keep As Boolean = False, Optional ByVal connection As String = Nothing) As Form1
         If Not keep Then File.Delete(ini_file_name)
+        If connection IsNot Nothing Then WriteIni(ini_file_name, "连接SQL代码", connection, ini_encoding)
+        For Each left As Form1 In Application.OpenForms.OfType(Of Form1).ToList()
+            Done(left)
+        Next
         Dim f As New Form1
         f.Show()
-        Application.DoEvents()
         Return f
     End Function
 

@@ -70,8 +70,7 @@ Public Class WindowTests
     ''' </summary>
     <Fact>
     Public Sub SettingsAreRestoredAtStart()
-        Dim f As Form1 = Open()
-        WriteIni(ini_file_name, "连接SQL代码", 连接, ini_encoding)
+        Dim f As Form1 = Open(connection:=连接)
         f.TextBox释放值.Text = "777"
         f.TextBox1释放间隔.Text = "3"
         Click(f.Button连接SQL)
