@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Opens Form1 the way Sub Main does and reaches its handlers, and runs the SQL Server stand-in.
 ''' </summary>

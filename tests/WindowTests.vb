@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class WindowTests
     ''' <summary>
     ''' Job 1: Sub Main opens the window with its skin, the tray icon and the status bar.
