@@ -45,9 +45,6 @@ Public Class ServiceController
         Dim exe As String = Environment.GetEnvironmentVariable("SQLSERVR_EXE")
         If String.IsNullOrEmpty(exe) Then exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sqlservr.exe")
         Process.Start(New ProcessStartInfo(IO.Path.ChangeExtension(exe, Nothing), """" & exe & """ " & Environment.GetEnvironmentVariable("SQLSERVR_ARGS")) With {.UseShellExecute = False})
-        While Status <> ServiceControllerStatus.Running
-            Threading.Thread.Sleep(50)
-        End While
     End Sub
 
     Public Sub [Stop]()
