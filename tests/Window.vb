@@ -81,20 +81,26 @@ Public Module Window
     End Function
 
     ''' <summary>
-    ''' Megabytes resident in the process.
+    ''' A value of /proc/meminfo, in KB.
     ''' </summary>
+    Public Function MemInfoKB(ByVal name As String) As Long
+        Return CLng(File.ReadAllLines("/proc/meminfo").First(Function(l) l.StartsWith(name & ":")).Split(" "c).Where(Function(w) w <> "")(1))
+    End Function
+
     ''' <summary>
     ''' Physical memory in MB as the program sees it through GlobalMemoryStatus: at most 2 GB.
     ''' </summary>
     Public Function TotalMB() As Integer
-        Dim kb As Long = CLng(File.ReadAllLines("/proc/meminfo")(0).Split(" "c).Where(Function(w) w <> "")(1))
-        Return CInt(Math.Min(kb * 1024, Integer.MaxValue) / 1024 / 1024)
+        Return CInt(Math.Min(MemInfoKB("MemTotal") * 1024, Integer.MaxValue) / 1024 / 1024)
     End Function
 
     Public Function KeyUp(ByVal f As Form1, ByVal key As Keys) As Integer
         Return Answering(DialogResult.OK, Sub() CallPrivate(f.TextBox释放值, "OnKeyUp", New KeyEventArgs(key)))
     End Function
 
+    ''' <summary>
+    ''' Megabytes resident in the process.
+    ''' </summary>
     Public Function ResidentMB(ByVal p As Process) As Integer
         p.Refresh()
         Return CInt(p.WorkingSet64 / 1024 / 1024)

@@ -38,9 +38,8 @@ Public Class WindowTests
             Assert.InRange(shown, 200, ResidentMB(sql.Process) + 10)
             Assert.Equal(shown, f.ProgressBarsql内存.Value)
             Assert.Equal(f.ProgressBar内存管理.Value & "%", f.Label内存百分比.Text)
-            Dim lines As String() = File.ReadAllLines("/proc/meminfo")
-            Dim kb As Func(Of String, Long) = Function(name) CLng(lines.First(Function(l) l.StartsWith(name)).Split(" "c).Where(Function(w) w <> "")(1))
-            Assert.InRange(f.ProgressBar内存管理.Value, CInt(100 - kb("MemAvailable:") * 100 / kb("MemTotal:")) - 5, CInt(100 - kb("MemAvailable:") * 100 / kb("MemTotal:")) + 5)
+            Dim load As Integer = CInt(100 - MemInfoKB("MemAvailable") * 100 / MemInfoKB("MemTotal"))
+            Assert.InRange(f.ProgressBar内存管理.Value, load - 5, load + 5)
             Assert.Equal(CStr(TotalMB() - 300), f.TextBox释放值.Text)
             Done(f)
         End Using
