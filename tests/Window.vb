@@ -88,10 +88,10 @@ Public Module Window
     End Function
 
     ''' <summary>
-    ''' Physical memory in MB as the program sees it through GlobalMemoryStatus: at most 2 GB.
+    ''' Physical memory in MB, all of which a 64-bit program sees through GlobalMemoryStatus.
     ''' </summary>
     Public Function TotalMB() As Integer
-        Return CInt(Math.Min(MemInfoKB("MemTotal") * 1024, Integer.MaxValue) / 1024 / 1024)
+        Return CInt(MemInfoKB("MemTotal") / 1024)
     End Function
 
     Public Function KeyUp(ByVal f As Form1, ByVal key As Keys) As Integer

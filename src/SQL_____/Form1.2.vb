@@ -17,6 +17,8 @@ Partial Public Class Form1
         Dim szResult As Object = ""
         szResult = strContent
         On Error Resume Next
+        ' Without the start marker there is nothing to cut.
+        If InStr(szResult, StartStr) = 0 Then Return ""
         Select Case CutType
             Case 1
                 strStart = InStr(szResult, StartStr)
@@ -123,7 +125,7 @@ Partial Public Class Form1
             mi = New Form1.MEMORY_INFO
             GlobalMemoryStatus(mi)
             ' Converts bytes to MB; 8589934592 bytes gives 8192.
-            totle = CInt(mi.dwTotalPhys / 1024.0# / 1024.0#)
+            totle = CInt(mi.dwTotalPhys.ToUInt64 / 1024.0# / 1024.0#)
             Label内存百分比.Text = mi.dwMemoryLoad.ToString & "%"
             ProgressBar内存管理.Maximum = 100
             ProgressBar内存管理.Value = CInt(mi.dwMemoryLoad)

@@ -273,9 +273,9 @@ Partial Public Class Form1
         Try
             If (e.KeyValue > 47 And e.KeyValue < 58) Or (e.KeyValue > 95 And e.KeyValue < 106) Or (e.KeyValue = 8) Or (e.KeyValue = 45) Or (e.KeyValue = 46) Then
                 Vk = TextBox释放值.Text
-                If CInt(TextBox释放值.Text.Trim) > CInt(Vh.dwTotalPhys / 1024 / 1024) Then
+                If CInt(TextBox释放值.Text.Trim) > CInt(Vh.dwTotalPhys.ToUInt64 / 1024 / 1024) Then
                     MsgBox("你仅有内存为：")
-                    TextBox释放值.Text = CInt(Vh.dwTotalPhys / 1024 / 1024) - 300
+                    TextBox释放值.Text = CInt(Vh.dwTotalPhys.ToUInt64 / 1024 / 1024) - 300
                 End If
             Else
                 TextBox释放值.Text = Vk

@@ -110,20 +110,21 @@ Partial Public Class Form1
     '内存信息结构 (用于函数 GlobalMemoryStatus)
     Structure MEMORY_INFO
         ''' <summary>
-        ''' Fields are marshalled in declaration order as 32-bit Integers; reordering, adding or
-        ''' retyping any field shifts every value that follows it.
+        ''' Fields are marshalled in declaration order: two 32-bit Integers, then six byte counts
+        ''' as wide as a pointer (SIZE_T); reordering, adding or retyping any field shifts every
+        ''' value that follows it.
         ''' </summary>
         Dim dwLength As Integer                  ' 结构大小
         ''' <summary>
         ''' Holds a percentage from 0 to 100, not a byte count.
         ''' </summary>
         Dim dwMemoryLoad As Integer             ' 当前内存利用率 (%)
-        Dim dwTotalPhys As Integer              ' 总物理内存
-        Dim dwAvailPhys As Integer              ' 可用物理内存
-        Dim dwTotalPageFile As Integer          ' 交换文件总的大小
-        Dim dwAvailPageFile As Integer          ' 当前可用交换文件大小
-        Dim dwTotalVirtual As Integer           ' 总虚拟内存
-        Dim dwAvailVirtual As Integer           ' 可用虚拟内存
+        Dim dwTotalPhys As UIntPtr              ' 总物理内存
+        Dim dwAvailPhys As UIntPtr              ' 可用物理内存
+        Dim dwTotalPageFile As UIntPtr          ' 交换文件总的大小
+        Dim dwAvailPageFile As UIntPtr          ' 当前可用交换文件大小
+        Dim dwTotalVirtual As UIntPtr           ' 总虚拟内存
+        Dim dwAvailVirtual As UIntPtr           ' 可用虚拟内存
     End Structure
     '内存信息
     Dim meminfo As MEMORY_INFO

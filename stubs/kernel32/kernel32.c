@@ -1,8 +1,14 @@
-/* Stand-in for kernel32's GlobalMemoryStatus on machines that are not Windows: fills the eight
-   32-bit fields of Form1.MEMORY_INFO from /proc/meminfo. Byte counts are capped at 2147483647,
-   as Windows does for a 32-bit program. */
+/* Stand-in for kernel32's GlobalMemoryStatus on machines that are not Windows: fills
+   MEMORYSTATUS (two 32-bit fields, then six SIZE_T byte counts) from /proc/meminfo. A 32-bit
+   program is shown at most 2147483647 bytes, as Windows does; a 64-bit one the whole memory. */
 #include <stdio.h>
 #include <string.h>
+#include <stddef.h>
+
+typedef struct {
+    unsigned int dwLength, dwMemoryLoad;
+    size_t dwTotalPhys, dwAvailPhys, dwTotalPageFile, dwAvailPageFile, dwTotalVirtual, dwAvailVirtual;
+} MEMORYSTATUS;
 
 static unsigned long long kb(const char *text, const char *name)
 {
@@ -12,25 +18,33 @@ static unsigned long long kb(const char *text, const char *name)
     return value;
 }
 
-static unsigned int capped(unsigned long long kilobytes)
+static size_t capped(unsigned long long bytes)
 {
-    unsigned long long bytes = kilobytes * 1024;
-    return bytes > 2147483647ULL ? 2147483647U : (unsigned int)bytes;
+    return sizeof(size_t) == 4 && bytes > 2147483647ULL ? 2147483647U : (size_t)bytes;
 }
 
-void GlobalMemoryStatus(unsigned int info[8])
+static void read_text(const char *path, char *text, size_t size)
 {
-    char text[8192] = "";
-    FILE *f = fopen("/proc/meminfo", "r");
-    if (f) { text[fread(text, 1, sizeof text - 1, f)] = 0; fclose(f); }
+    FILE *f = fopen(path, "r");
+    text[0] = 0;
+    if (f) { text[fread(text, 1, size - 1, f)] = 0; fclose(f); }
+}
+
+void GlobalMemoryStatus(MEMORYSTATUS *info)
+{
+    char text[8192];
+    read_text("/proc/meminfo", text, sizeof text);
     unsigned long long total = kb(text, "MemTotal:"), avail = kb(text, "MemAvailable:");
     unsigned long long swap = kb(text, "SwapTotal:"), swapFree = kb(text, "SwapFree:");
-    info[0] = 32;
-    info[1] = total ? (unsigned int)((total - avail) * 100 / total) : 0;
-    info[2] = capped(total);
-    info[3] = capped(avail);
-    info[4] = capped(total + swap);
-    info[5] = capped(avail + swapFree);
-    info[6] = 2147483647U;
-    info[7] = 2147483647U;
+    read_text("/proc/self/status", text, sizeof text);
+    /* The user address space: 2 GB for a 32-bit program, 128 TB for a 64-bit one. */
+    unsigned long long space = sizeof(size_t) == 4 ? 2147483647ULL : 1ULL << 47;
+    info->dwLength = sizeof *info;
+    info->dwMemoryLoad = total ? (unsigned int)((total - avail) * 100 / total) : 0;
+    info->dwTotalPhys = capped(total * 1024);
+    info->dwAvailPhys = capped(avail * 1024);
+    info->dwTotalPageFile = capped((total + swap) * 1024);
+    info->dwAvailPageFile = capped((avail + swapFree) * 1024);
+    info->dwTotalVirtual = capped(space);
+    info->dwAvailVirtual = capped(space - kb(text, "VmSize:") * 1024);
 }
