@@ -30,11 +30,11 @@ Public Class ReleaseTests
             Dim f As Form1 = Open(connection:=连接)
             Process.Start("kill", "-STOP " & sql.Process.Id).WaitForExit()
             Click(f.Button连接SQL)
-            Assert.True(Pump(Function() CBool(Field(f, "Vi"))))
+            Assert.True(Pump(Function() CBool(Field(f, "正在释放"))))
             Assert.Equal(1, Answering(DialogResult.OK, Sub() Click(f.Button连接SQL)))
             Assert.Equal("已经在执行释放！", f.底状态.Text)
             Process.Start("kill", "-CONT " & sql.Process.Id).WaitForExit()
-            Assert.True(Pump(Function() Not CBool(Field(f, "Vi"))))
+            Assert.True(Pump(Function() Not CBool(Field(f, "正在释放"))))
             Done(f)
         End Using
     End Sub
@@ -110,7 +110,7 @@ Public Class ReleaseTests
     Public Sub WrongConnectionIsLogged()
         Dim f As Form1 = Open(connection:="Data Source=127.0.0.1,1;User ID=sa;Password=sa;Connect Timeout=2")
         Click(f.Button连接SQL)
-        Assert.True(Pump(Function() f.TextBox日志.Text <> "" AndAlso Not CBool(Field(f, "Vi"))))
+        Assert.True(Pump(Function() f.TextBox日志.Text <> "" AndAlso Not CBool(Field(f, "正在释放"))))
         Assert.DoesNotContain("释放SQL内存到", f.TextBox日志.Text)
         Done(f)
     End Sub

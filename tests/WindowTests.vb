@@ -74,7 +74,7 @@ Public Class WindowTests
         f.ComboBox1版本.SelectedIndex = 0
         Assert.Equal("0", ReadIni(ini_file_name, "版本", ini_encoding))
         Click(f.CheckBox开机启动)
-        Assert.True(Pump(Function() Not CBool(Field(f, "Vi"))))
+        Assert.True(Pump(Function() Not CBool(Field(f, "正在释放"))))
         Done(f)
         Dim g As Form1 = Open(keep:=True)
         Assert.True(Pump(Function() g.Label内存百分比.Text <> ""))

@@ -10,12 +10,12 @@ Partial Public Class Form1
     ''' 要释放到的值
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Ve As Integer
+    Dim 目标释放值 As Integer
     ''' <summary>
     ''' 当前占用的值
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Va As Integer
+    Dim SQL占用值 As Integer
     ''' <summary>
     ''' 注册码正确或错误
     ''' </summary>
@@ -24,29 +24,28 @@ Partial Public Class Form1
     Dim Vc As String
     Dim Vd As String
     Dim Vf As String
-    Dim Vh As MEMORY_INFO
     ''' <summary>
     ''' 已经在执行释放的标志位
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Vi As Boolean
+    Dim 正在释放 As Boolean
     ''' <summary>
     ''' 执行释放函数计数
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Vj As Integer
+    Dim 释放次数 As Integer
     ''' <summary>
     ''' 记录最后一次释放值
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Vk As String
+    Dim 上次释放值 As String
     ''' <summary>
     ''' 隐藏窗口标志位
     ''' </summary>
     ''' <remarks></remarks>
-    Dim Vl As Boolean
-    Dim Vm As String
-    Dim Vo As Integer
+    Dim 窗口已隐藏 As Boolean
+    Dim 窗口操作 As String
+    Dim 倒计时毫秒 As Integer
 
     Private Delegate Sub BooleanCallback(ByVal value As Boolean)
 #End Region
@@ -126,16 +125,16 @@ Partial Public Class Form1
                 Timer释放.Interval = CInt(TextBox1释放间隔.Text.Trim) * 1000 * 60
             End If
 
-            Ve = Int(TextBox释放值.Text.ToString)
-            If Vi = True Then
+            目标释放值 = Int(TextBox释放值.Text.ToString)
+            If 正在释放 = True Then
                 底状态.Text = "已经在执行释放！"
                 MsgBox("已经在执行释放！")
                 Exit Sub
             End If
-            If Vj = 0 Then
+            If 释放次数 = 0 Then
                 Dim t As New Thread(AddressOf 执行释放)
                 t.Start()
-                Vj = Vj + 1
+                释放次数 = 释放次数 + 1
             End If
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
@@ -161,13 +160,13 @@ Partial Public Class Form1
             pros = Process.GetProcesses
             For i = 0 To pros.Length - 1
                 If pros(i).ProcessName = "sqlservr" Then
-                    Va = pros(i).WorkingSet64 / 1024
+                    SQL占用值 = pros(i).WorkingSet64 / 1024
                     Exit For
                 End If
             Next
             Dim u As Integer = 0
-            u = Ve * 1024
-            If Va >= u Then
+            u = 目标释放值 * 1024
+            If SQL占用值 >= u Then
                 Dim S0 As New Thread(AddressOf 执行释放)
                 S0.Start()
             End If
@@ -231,12 +230,12 @@ Partial Public Class Form1
     Private Sub NotifyIcon1_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles NotifyIcon1.MouseClick, NotifyIcon1.MouseDoubleClick
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                Vm = "ShowForm"
+                窗口操作 = "ShowForm"
                 Me.ShowInTaskbar = True
                 Me.Show()
                 Me.WindowState = FormWindowState.Normal
-                Vl = 0
-                Vm = ""
+                窗口已隐藏 = 0
+                窗口操作 = ""
                 Me.Activate()
             ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             End If
@@ -257,7 +256,7 @@ Partial Public Class Form1
             Me.ShowInTaskbar = True
             Me.Show()
             Me.WindowState = FormWindowState.Normal
-            Vl = 0
+            窗口已隐藏 = 0
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
         End Try
@@ -272,13 +271,13 @@ Partial Public Class Form1
     Private Sub TextBox释放值_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox释放值.KeyUp
         Try
             If (e.KeyValue > 47 And e.KeyValue < 58) Or (e.KeyValue > 95 And e.KeyValue < 106) Or (e.KeyValue = 8) Or (e.KeyValue = 45) Or (e.KeyValue = 46) Then
-                Vk = TextBox释放值.Text
-                If CInt(TextBox释放值.Text.Trim) > CInt(Vh.dwTotalPhys.ToUInt64 / 1024 / 1024) Then
+                上次释放值 = TextBox释放值.Text
+                If CInt(TextBox释放值.Text.Trim) > CInt(meminfo.dwTotalPhys.ToUInt64 / 1024 / 1024) Then
                     MsgBox("你仅有内存为：")
-                    TextBox释放值.Text = CInt(Vh.dwTotalPhys.ToUInt64 / 1024 / 1024) - 300
+                    TextBox释放值.Text = CInt(meminfo.dwTotalPhys.ToUInt64 / 1024 / 1024) - 300
                 End If
             Else
-                TextBox释放值.Text = Vk
+                TextBox释放值.Text = 上次释放值
                 TextBox释放值.Focus()
             End If
         Catch ex As Exception
@@ -291,17 +290,17 @@ Partial Public Class Form1
 #Region "计时器计数"
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Try
-            If Vi = True Then
+            If 正在释放 = True Then
                 Timer1.Enabled = False
                 底状态.Text = "已经在执行释放！"
                 MsgBox("已经在执行释放！")
                 Exit Sub
             End If
-            If Vo = 0 Then
-                Vo = Timer释放.Interval
+            If 倒计时毫秒 = 0 Then
+                倒计时毫秒 = Timer释放.Interval
             End If
-            Vo = Vo - 1000
-            底状态.Text = "进程监视器启动，" & CDbl(Vo / 1000) & "秒后强制情况"
+            倒计时毫秒 = 倒计时毫秒 - 1000
+            底状态.Text = "进程监视器启动，" & CDbl(倒计时毫秒 / 1000) & "秒后强制情况"
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
         End Try

@@ -8,7 +8,7 @@ Partial Public Class Form1
             Dim 值 As String = ReadIni(ini_file_name, "释放值", ini_encoding)
             If 值 <> "" Then
                 TextBox释放值.Text = 值
-                m_int礼物 = CInt(值)
+                m_int释放值 = CInt(值)
             End If
             值 = ReadIni(ini_file_name, "频率", ini_encoding)
             If 值 <> "" Then TextBox1释放间隔.Text = 值
@@ -16,7 +16,7 @@ Partial Public Class Form1
             CheckBox开机启动SQL.Checked = ReadIni(ini_file_name, "开机连接SQL", ini_encoding) = "启用开机连接"
             值 = ReadIni(ini_file_name, "版本", ini_encoding)
             If 值 <> "" Then ComboBox1版本.SelectedIndex = CInt(值)
-            GlobalMemoryStatus(Vh)
+            GlobalMemoryStatus(meminfo)
             读取网卡()
             Timer检测启动.Enabled = True
             If CheckBox开机启动SQL.Checked Then Button连接SQL_Click(Button连接SQL, EventArgs.Empty)
@@ -45,31 +45,31 @@ Partial Public Class Form1
 
 #Region "执行释放"
     ''' <summary>
-    ''' Runs on a worker thread: caps SQL Server's 'max server memory' at Ve MB, so that it gives
-    ''' memory back. The connection string is the setting 连接SQL代码, else the local default
+    ''' Runs on a worker thread: caps SQL Server's 'max server memory' at 目标释放值 MB, so that it
+    ''' gives memory back. The connection string is the setting 连接SQL代码, else the local default
     ''' instance with a Windows login.
     ''' </summary>
     Public Sub 执行释放()
-        Vi = True
+        正在释放 = True
         Try
             Dim 连接代码 As String = ReadIni(ini_file_name, "连接SQL代码", ini_encoding)
             If 连接代码 = "" Then 连接代码 = "Data Source=.;Integrated Security=SSPI"
             Dim sql As String = "EXEC sp_configure 'show advanced options', 1" & vbCrLf & "RECONFIGURE" & vbCrLf &
-                "EXEC sp_configure 'max server memory', @Ve" & vbCrLf & "RECONFIGURE"
+                "EXEC sp_configure 'max server memory', @目标释放值" & vbCrLf & "RECONFIGURE"
             ' SQL Server 2000 (版本 0) has no DBCC FREESYSTEMCACHE.
             If ComboBox1版本.SelectedIndex <> 0 Then sql = sql & vbCrLf & "DBCC FREESYSTEMCACHE('ALL')"
             Using conn As New SqlClient.SqlConnection(连接代码)
                 conn.Open()
                 Using cmd As New SqlClient.SqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@Ve", Ve)
+                    cmd.Parameters.AddWithValue("@目标释放值", 目标释放值)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
-            输入log(Now.ToString & " 释放SQL内存到 " & Ve & "M" & vbCrLf)
+            输入log(Now.ToString & " 释放SQL内存到 " & 目标释放值 & "M" & vbCrLf)
         Catch ex As Exception
             输入log(Now.ToString & " " & ex.Message & vbCrLf)
         Finally
-            Vi = False
+            正在释放 = False
         End Try
     End Sub
 #End Region

@@ -6,7 +6,7 @@ Namespace SQL内存释放器
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Dim m_int礼物 As Integer
+    Dim m_int释放值 As Integer
     Dim m_strDiskSN As String = ""
     Private Shared g_KeyIV() As Byte = {&H51, &H4D, &H2A, &H17, &H6C, &H39, &HE4, &H08}
     Dim mi As Form1.MEMORY_INFO
@@ -131,8 +131,8 @@ Partial Public Class Form1
             ProgressBar内存管理.Value = CInt(mi.dwMemoryLoad)
             ' The threshold is seeded only on the first call, to total minus 300 MB (8192 gives
             ' 7892).
-            If Me.m_int礼物 = 0 Then
-                Me.m_int礼物 = totle - 300
+            If Me.m_int释放值 = 0 Then
+                Me.m_int释放值 = totle - 300
                 TextBox释放值.Text = totle - 300
                 TextBox释放值.Enabled = True
             End If
