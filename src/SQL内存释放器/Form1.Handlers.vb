@@ -125,7 +125,7 @@ Partial Public Class Form1
                 Timer释放.Interval = CInt(TextBox1释放间隔.Text.Trim) * 1000 * 60
             End If
 
-            目标释放值 = Int(TextBox释放值.Text.ToString)
+            目标释放值 = Int(TextBox释放值.Text)
             If 正在释放 = True Then
                 底状态.Text = "已经在执行释放！"
                 MsgBox("已经在执行释放！")
@@ -164,11 +164,9 @@ Partial Public Class Form1
                     Exit For
                 End If
             Next
-            Dim u As Integer = 0
-            u = 目标释放值 * 1024
-            If SQL占用值 >= u Then
-                Dim S0 As New Thread(AddressOf 执行释放)
-                S0.Start()
+            If SQL占用值 >= 目标释放值 * 1024 Then
+                Dim t As New Thread(AddressOf 执行释放)
+                t.Start()
             End If
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
@@ -234,7 +232,7 @@ Partial Public Class Form1
                 Me.ShowInTaskbar = True
                 Me.Show()
                 Me.WindowState = FormWindowState.Normal
-                窗口已隐藏 = 0
+                窗口已隐藏 = False
                 窗口操作 = ""
                 Me.Activate()
             ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
@@ -256,7 +254,7 @@ Partial Public Class Form1
             Me.ShowInTaskbar = True
             Me.Show()
             Me.WindowState = FormWindowState.Normal
-            窗口已隐藏 = 0
+            窗口已隐藏 = False
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
         End Try
@@ -300,7 +298,7 @@ Partial Public Class Form1
                 倒计时毫秒 = Timer释放.Interval
             End If
             倒计时毫秒 = 倒计时毫秒 - 1000
-            底状态.Text = "进程监视器启动，" & CDbl(倒计时毫秒 / 1000) & "秒后强制情况"
+            底状态.Text = "进程监视器启动，" & 倒计时毫秒 / 1000 & "秒后强制情况"
         Catch ex As Exception
             输入log(ex.Message & vbCrLf & ex.StackTrace & vbCrLf)
         End Try
@@ -310,11 +308,9 @@ Partial Public Class Form1
 #Region "打开链接"
     Private Sub 打开链接(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            Dim 参数 As String
             Dim p As New Process
             p.StartInfo.FileName = 获取浏览器路径()
-            参数 = ""
-            p.StartInfo.Arguments = 参数
+            p.StartInfo.Arguments = ""
             p.Start()
         Catch ex As Exception
 
@@ -323,11 +319,9 @@ Partial Public Class Form1
 
     Private Sub 底作者信息_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 底作者信息.Click
         Try
-            Dim 参数 As String
             Dim p As New Process
             p.StartInfo.FileName = 获取浏览器路径()
-            参数 = ""
-            p.StartInfo.Arguments = 参数
+            p.StartInfo.Arguments = ""
             p.Start()
         Catch ex As Exception
 

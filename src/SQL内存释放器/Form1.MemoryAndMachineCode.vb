@@ -14,22 +14,20 @@ Partial Public Class Form1
     Public Function strCut(ByVal strContent, ByVal StartStr, ByVal EndStr, ByVal CutType) As String
         Dim strStart As Object = ""
         Dim strEnd As Object = ""
-        Dim szResult As Object = ""
-        szResult = strContent
         On Error Resume Next
         ' Without the start marker there is nothing to cut.
-        If InStr(szResult, StartStr) = 0 Then Return ""
+        If InStr(strContent, StartStr) = 0 Then Return ""
         Select Case CutType
             Case 1
-                strStart = InStr(szResult, StartStr)
+                strStart = InStr(strContent, StartStr)
                 ' Type 1 keeps both markers and type 2 drops them; for "a[b]c" with "[" and "]",
                 ' type 1 gives "[b]" and type 2 gives "b".
-                strEnd = InStr(strStart, szResult, EndStr) + Len(EndStr)
+                strEnd = InStr(strStart, strContent, EndStr) + Len(EndStr)
             Case 2
-                strStart = InStr(szResult, StartStr) + Len(StartStr)
-                strEnd = InStr(strStart, szResult, EndStr)
+                strStart = InStr(strContent, StartStr) + Len(StartStr)
+                strEnd = InStr(strStart, strContent, EndStr)
         End Select
-        strCut = Mid(szResult, CInt(strStart), CInt(strEnd - strStart))
+        strCut = Mid(strContent, CInt(strStart), CInt(strEnd - strStart))
     End Function
 
 
@@ -120,39 +118,38 @@ Partial Public Class Form1
 
     Public Sub 内存管理()
         Try
-            Dim totle As Object
+            Dim 总内存 As Integer
 
             mi = New Form1.MEMORY_INFO
             GlobalMemoryStatus(mi)
             ' Converts bytes to MB; 8589934592 bytes gives 8192.
-            totle = CInt(mi.dwTotalPhys.ToUInt64 / 1024.0# / 1024.0#)
+            总内存 = CInt(mi.dwTotalPhys.ToUInt64 / 1024.0# / 1024.0#)
             Label内存百分比.Text = mi.dwMemoryLoad.ToString & "%"
             ProgressBar内存管理.Maximum = 100
-            ProgressBar内存管理.Value = CInt(mi.dwMemoryLoad)
+            ProgressBar内存管理.Value = mi.dwMemoryLoad
             ' The threshold is seeded only on the first call, to total minus 300 MB (8192 gives
             ' 7892).
             If Me.m_int释放值 = 0 Then
-                Me.m_int释放值 = totle - 300
-                TextBox释放值.Text = totle - 300
+                Me.m_int释放值 = 总内存 - 300
+                TextBox释放值.Text = 总内存 - 300
                 TextBox释放值.Enabled = True
             End If
-            If totle > 0 Then
-                Dim num2 As Integer = 0
+            If 总内存 > 0 Then
+                Dim sql内存 As Integer = 0
                 Dim processes As Process() = Process.GetProcesses
-                For num As Integer = 0 To processes.Length - 1
+                For i As Integer = 0 To processes.Length - 1
                     ' Only the first sqlservr process found is measured.
-                    If (processes(num).ProcessName = "sqlservr") Then
-                        num2 = CInt((processes(num).WorkingSet64 / 1024.0# / 1024.0#))
+                    If (processes(i).ProcessName = "sqlservr") Then
+                        sql内存 = CInt(processes(i).WorkingSet64 / 1024.0# / 1024.0#)
                         Exit For
                     End If
                 Next
-                If (num2 > 1) Then
-                    Dim int比例 As Integer = CInt(num2 / totle)
-                    Labelsql内存.Text = "SQL驻留内存：" & num2 & "M"
-                    ProgressBarsql内存.Maximum = totle
+                If (sql内存 > 1) Then
+                    Labelsql内存.Text = "SQL驻留内存：" & sql内存 & "M"
+                    ProgressBarsql内存.Maximum = 总内存
                     ' Value must not exceed Maximum; if it does, the exception is logged by the
                     ' Catch below.
-                    ProgressBarsql内存.Value = num2
+                    ProgressBarsql内存.Value = sql内存
                 Else
                     Labelsql内存.Text = ""
                     ProgressBarsql内存.Maximum = 100
