@@ -268,7 +268,7 @@ Partial Public Class Form1
 #Region "TextBox释放值"
     Private Sub TextBox释放值_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox释放值.KeyUp
         Try
-            If (e.KeyValue > 47 And e.KeyValue < 58) Or (e.KeyValue > 95 And e.KeyValue < 106) Or (e.KeyValue = 8) Or (e.KeyValue = 45) Or (e.KeyValue = 46) Then
+            If (e.KeyValue >= Keys.D0 And e.KeyValue <= Keys.D9) Or (e.KeyValue >= Keys.NumPad0 And e.KeyValue <= Keys.NumPad9) Or (e.KeyValue = Keys.Back) Or (e.KeyValue = Keys.Insert) Or (e.KeyValue = Keys.Delete) Then
                 上次释放值 = TextBox释放值.Text
                 If CInt(TextBox释放值.Text.Trim) > CInt(meminfo.dwTotalPhys.ToUInt64 / 1024 / 1024) Then
                     MsgBox("你仅有内存为：")
