@@ -1,6 +1,6 @@
 Public Class ReleaseTests
     ''' <summary>
-    ''' Job 4: 连接到SQL saves its values, and SQL Server's memory comes down to 释放值.
+    ''' 连接到SQL saves its values, and SQL Server's memory comes down to 释放值.
     ''' </summary>
     <Fact>
     Public Sub ConnectReleasesDownToTheValue()
@@ -22,7 +22,7 @@ Public Class ReleaseTests
     End Sub
 
     ''' <summary>
-    ''' Job 4: a second click while a release runs says so.
+    ''' A second click while a release runs says so.
     ''' </summary>
     <Fact>
     Public Sub SecondClickWhileReleasing()
@@ -40,7 +40,7 @@ Public Class ReleaseTests
     End Sub
 
     ''' <summary>
-    ''' Job 5: Timer1 counts down; a Timer释放 tick fails the registration check and releases
+    ''' Timer1 counts down; a Timer释放 tick fails the registration check and releases
     ''' while sqlservr holds at least 释放值.
     ''' </summary>
     <Fact>
@@ -87,7 +87,7 @@ Public Class ReleaseTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 4 and 6: 版本 2000 releases without what SQL Server 2000 lacks.
+    ''' 版本 2000 releases without what SQL Server 2000 lacks.
     ''' </summary>
     <Fact>
     Public Sub Version2000Releases()
@@ -116,7 +116,7 @@ Public Class ReleaseTests
     End Sub
 
     ''' <summary>
-    ''' Job 9: with 检测SQL服务故障 on, the next start connects and releases by itself.
+    ''' With 检测SQL服务故障 on, the next start connects and releases by itself.
     ''' </summary>
     <Fact>
     Public Sub ConnectAtStart()

@@ -1,6 +1,6 @@
 Public Class ServiceTests
     ''' <summary>
-    ''' Job 7: 暂停, 启动 and 停止 drive MSSQLSERVER; the lights, the buttons and the saved status follow.
+    ''' 暂停, 启动 and 停止 drive MSSQLSERVER; the lights, the buttons and the saved status follow.
     ''' </summary>
     <Fact>
     Public Sub ButtonsDriveTheService()

@@ -1,6 +1,6 @@
 Public Class WindowTests
     ''' <summary>
-    ''' Job 1: Sub Main opens the window with its skin, the tray icon and the status bar.
+    ''' Sub Main opens the window with its skin, the tray icon and the status bar.
     ''' </summary>
     <Fact>
     Public Sub MainOpensTheWindow()
@@ -27,7 +27,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 2: the memory-load bar and "N%", SQL's resident memory, 释放值 seeded to total − 300.
+    ''' The memory-load bar and "N%", SQL's resident memory, 释放值 seeded to total − 300.
     ''' </summary>
     <Fact>
     Public Sub MonitorShowsMemoryLoadAndSqlMemory()
@@ -46,7 +46,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 3: 释放值 keeps digits only, and a value above physical memory becomes total − 300.
+    ''' 释放值 keeps digits only, and a value above physical memory becomes total − 300.
     ''' </summary>
     <Fact>
     Public Sub ReleaseValueKeepsDigitsAndFitsMemory()
@@ -63,7 +63,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 6 and 10: the version choice and the other settings are saved and restored at start.
+    ''' The version choice and the other settings are saved and restored at start.
     ''' </summary>
     <Fact>
     Public Sub SettingsAreRestoredAtStart()
@@ -87,7 +87,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 8: 开机启动 writes the INI and the Run value, and clears them again.
+    ''' 开机启动 writes the INI and the Run value, and clears them again.
     ''' </summary>
     <Fact>
     Public Sub StartWithWindowsSetsTheRunValue()
@@ -103,7 +103,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 11: the machine code is the same on every start, and a click copies it.
+    ''' The machine code is the same on every start, and a click copies it.
     ''' </summary>
     <Fact>
     Public Sub MachineCodeIsStableAndCopies()
@@ -120,7 +120,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 12: the tray icon and 显示窗口 show the window; 关闭软件 asks first.
+    ''' The tray icon and 显示窗口 show the window; 关闭软件 asks first.
     ''' </summary>
     <Fact>
     Public Sub TrayShowsTheWindowAndAsksBeforeExit()
@@ -138,7 +138,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 13: 底作者信息 starts the browser named by the http open command.
+    ''' 底作者信息 starts the browser named by the http open command.
     ''' </summary>
     <Fact>
     Public Sub AuthorLinkStartsTheDefaultBrowser()
@@ -155,7 +155,7 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Job 14: strCut keeps (type 1) or drops (type 2) the markers; DecryptDES reads EncryptDES.
+    ''' strCut keeps (type 1) or drops (type 2) the markers; DecryptDES reads EncryptDES.
     ''' </summary>
     <Fact>
     Public Sub StrCutAndDesRoundTrip()
